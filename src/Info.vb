@@ -4,9 +4,8 @@ Public Class Info
     Private Sub Info_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim data As String = ("30/09/2010")
         Dim ffmpegver As String = ("1.0 rev 25107")
-        ' Relative path resolves against the current working directory, not the program folder; a
-        ' missing file throws before any text is set.
-        Dim lettore As New StreamReader("docs\notes.txt")
+        ' The notes are read from the program folder; a missing file throws before any text is set.
+        Dim lettore As New StreamReader(Application.StartupPath & "\docs\notes.txt")
         Dim notes As String
 
         Me.Text = ("About this program")
