@@ -7,25 +7,16 @@ Public Class UpdaterTests
         Settings("lan=en" & vbLf & "visit=no" & vbLf & "update=no" & vbLf)
     End Sub
 
-    <Fact>
-    Public Sub TheCheckComparesTheServedVersion()
-        Serve("800")
+    <Theory>
+    <InlineData("800", True, "A new version has been published ! Click START to download it.")>
+    <InlineData("700", False, "Your version is up-to-date.")>
+    <InlineData(Nothing, False, "404")>
+    Public Sub TheCheckComparesTheServedVersion(ByVal version As String, ByVal newer As Boolean, ByVal message As String)
+        Serve(version)
         Using updater As New Updates
             updater.Show()
-            Assert.True(updater.cstart.Enabled)
-            Assert.Equal("A new version has been published ! Click START to download it.", updater.lout.Text)
-        End Using
-        Serve("700")
-        Using updater As New Updates
-            updater.Show()
-            Assert.False(updater.cstart.Enabled)
-            Assert.Equal("Your version is up-to-date.", updater.lout.Text)
-        End Using
-        Serve(Nothing)
-        Using updater As New Updates
-            updater.Show()
-            Assert.False(updater.cstart.Enabled)
-            Assert.Contains("404", updater.lout.Text)
+            Assert.Equal(newer, updater.cstart.Enabled)
+            Assert.Contains(message, updater.lout.Text)
         End Using
     End Sub
 
