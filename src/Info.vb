@@ -11,6 +11,7 @@ Public Class Info
         Me.Text = ("About this program")
         Testo.Text = "Iconvert4you version: " & Application.ProductVersion & " Beta 2 [codename Europe]" & vbNewLine & vbNewLine & "Release date: " & data & vbNewLine & vbNewLine & "FFMPEG version: " & ffmpegver
         notes = lettore.ReadToEnd
+        lettore.Close()
         Testo.Text = Testo.Text & vbNewLine & vbNewLine & notes
         Testo.DeselectAll()
 

@@ -7,6 +7,7 @@ Public Class Options
     Dim visit As Boolean
     Dim agg As Boolean
     Dim main As Boolean
+    Dim ads As String
 
     Private Sub cannulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cannulla.Click
         Me.Close()
@@ -83,8 +84,9 @@ Public Class Options
         End If
         ' ignora impostazioni Ads
         x = r.ReadLine
+        ads = x
         ' The fourth key takes fourteen characters before its value; it only sets main and has no
-        ' control on this form.
+        ' control on this form, and Apply writes its line back as read.
         temp = Mid(x, 15, 3)
         If temp = "yes" Then
             main = True
@@ -215,6 +217,8 @@ Public Class Options
         Else
             tw.WriteLine("update=no")
         End If
+
+        If ads IsNot Nothing Then tw.WriteLine(ads)
 
         tw.Close()
 

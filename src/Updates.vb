@@ -29,8 +29,9 @@ Public Class Updates
             temp = Insti.ReadLine()
             msgs(k) = temp
         Loop Until k = n
+        Insti.Close()
         'scarica il file di aggiornamento
-        extlink = "http://www.updates.example/iconvert/version.txt"
+        extlink = "https://www.updates.example/iconvert/version.txt"
         extfile1 = "version.txt"
         If IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & extfile1) Then
             Kill(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & extfile1)
@@ -42,12 +43,14 @@ Public Class Updates
         If intnewver > vercorr Then
             'scarica il file per il link dove ricavare l'aggiornamento
             extfile2 = "link.txt"
-            extlink2 = "http://www.updates.example/iconvert/link.txt"
+            extlink2 = "https://www.updates.example/iconvert/link.txt"
             If IO.File.Exists(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & extfile2) Then
                 Kill(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & extfile2)
             End If
             My.Computer.Network.DownloadFile(extlink2, My.Computer.FileSystem.SpecialDirectories.Temp & "\" & extfile2)
             extrlink = My.Computer.FileSystem.ReadAllText(My.Computer.FileSystem.SpecialDirectories.Temp & "\" & extfile2)
+            ' UPDATE runs the downloaded file, so it is fetched over HTTPS alone, as the files above.
+            If Not extrlink.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then Err.Raise(5, , "The update link is not secure: " & extrlink)
             'esegui aggiornamento
             pcheck.Value = "100"
             lout.Text = "A new version has been published ! Click START to download it."

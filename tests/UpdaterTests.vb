@@ -8,11 +8,12 @@ Public Class UpdaterTests
     End Sub
 
     <Theory>
-    <InlineData("800", True, "A new version has been published ! Click START to download it.")>
-    <InlineData("700", False, "Your version is up-to-date.")>
-    <InlineData(Nothing, False, "404")>
-    Public Sub TheCheckComparesTheServedVersion(ByVal version As String, ByVal newer As Boolean, ByVal message As String)
-        Serve(version)
+    <InlineData("800", "https:", True, "A new version has been published ! Click START to download it.")>
+    <InlineData("700", "https:", False, "Your version is up-to-date.")>
+    <InlineData(Nothing, "https:", False, "404")>
+    <InlineData("800", "http:", False, "The update link is not secure")>
+    Public Sub TheCheckComparesTheServedVersion(ByVal version As String, ByVal scheme As String, ByVal newer As Boolean, ByVal message As String)
+        Serve(version, scheme & "//www.updates.example/iconvert/update_iconvert.exe")
         Using updater As New Updates
             updater.Show()
             Assert.Equal(newer, updater.cstart.Enabled)
@@ -40,7 +41,7 @@ Public Class UpdaterTests
         File.Delete(saved)
         Dim downloader As New FileDownloader(False)
         downloader.LocalDirectory = FileIO.SpecialDirectories.Temp
-        downloader.Files.Add(New FileDownloader.FileInfo("http://www.updates.example/iconvert/update_iconvert.exe"))
+        downloader.Files.Add(New FileDownloader.FileInfo("https://www.updates.example/iconvert/update_iconvert.exe"))
         downloader.Start()
         WaitFor(Function() downloader.CurrentFileProgress > 0)
         downloader.Pause()
@@ -59,7 +60,7 @@ Public Class UpdaterTests
         Serve("800")
         Dim downloader As New FileDownloader(False)
         downloader.LocalDirectory = FileIO.SpecialDirectories.Temp
-        downloader.Files.Add(New FileDownloader.FileInfo("http://www.updates.example/iconvert/missing.exe"))
+        downloader.Files.Add(New FileDownloader.FileInfo("https://www.updates.example/iconvert/missing.exe"))
         downloader.Start()
         Threading.Thread.Sleep(500)
         Assert.Equal(0, downloader.CurrentFilePercentage)
