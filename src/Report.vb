@@ -13,7 +13,7 @@ Public Class Report
     Private Sub Report_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' carica pubblicita
-        On Error GoTo L0
+        On Error GoTo errore
 
         If My.Computer.Network.IsAvailable = True Then
 
@@ -23,7 +23,7 @@ Public Class Report
 
         Exit Sub
 
-L0:
+errore:
 
         ' Time fields are not zero-padded, so 9:07:05 is logged as 9:7:5.
         tlog.Text = tlog.Text & vbCrLf & Now.Day & "/" & Now.Month & "/" & Now.Year & " " & Now.Hour & ":" & Now.Minute & ":" & Now.Second & " - Error: " & Err.Description
