@@ -6,7 +6,7 @@ Public Class Options
     Dim temp As String
     Dim visit As Boolean
     Dim agg As Boolean
-    Dim main As Boolean
+    Dim showads As Boolean
     Dim ads As String
 
     Private Sub cannulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cannulla.Click
@@ -85,13 +85,13 @@ Public Class Options
         ' ignora impostazioni Ads
         x = r.ReadLine
         ads = x
-        ' The fourth key takes fourteen characters before its value; it only sets main and has no
-        ' control on this form, and Apply writes its line back as read.
+        ' The fourth key takes fourteen characters before its value; it only sets showads, which
+        ' the disabled Show Ads box doesn't follow, and Apply writes its line back as read.
         temp = Mid(x, 15, 3)
         If temp = "yes" Then
-            main = True
+            showads = True
         Else
-            main = False
+            showads = False
         End If
 
         r.Close()
