@@ -12,24 +12,24 @@ Public Class Updates
     Private Sub Update_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'codice da modificare se si vuole aggiornare la versione dalla quale l'aggiornatore opera
         On Error GoTo errore
-        vercorr = "700"
+        vercorr = 700
         sver = "1.0 Beta 2"
         Me.Text = "Iconvert4you Updater"
-        Dim InstFile As New IO.StreamReader(Application.StartupPath & "\settings.ini")
-        temp = InstFile.ReadLine()
+        Dim SettingsFile As New IO.StreamReader(Application.StartupPath & "\settings.ini")
+        temp = SettingsFile.ReadLine()
         slang = Mid(temp, 5)
-        temp = InstFile.ReadLine()
-        InstFile.Close()
+        temp = SettingsFile.ReadLine()
+        SettingsFile.Close()
         'CARICO lA LINGUA PER MESSAGGI!
         k = 0
         n = 50
-        Dim Insti As New IO.StreamReader(Application.StartupPath & "\langs\" & slang & ".txt", System.Text.Encoding.Default)
+        Dim LangFile As New IO.StreamReader(Application.StartupPath & "\langs\" & slang & ".txt", System.Text.Encoding.Default)
         Do
             k = k + 1
-            temp = Insti.ReadLine()
+            temp = LangFile.ReadLine()
             msgs(k) = temp
         Loop Until k = n
-        Insti.Close()
+        LangFile.Close()
         'scarica il file di aggiornamento
         extlink = "https://www.updates.example/iconvert/version.txt"
         extfile1 = "version.txt"
@@ -52,11 +52,11 @@ Public Class Updates
             ' UPDATE runs the downloaded file, so it is fetched over HTTPS alone, as the files above.
             If Not extrlink.StartsWith("https://", StringComparison.OrdinalIgnoreCase) Then Err.Raise(5, , "The update link is not secure: " & extrlink)
             'esegui aggiornamento
-            pcheck.Value = "100"
+            pcheck.Value = 100
             lout.Text = "A new version has been published ! Click START to download it."
             cstart.Enabled = True
         Else
-            pcheck.Value = "100"
+            pcheck.Value = 100
             lout.Text = "Your version is up-to-date."
         End If
         Exit Sub
